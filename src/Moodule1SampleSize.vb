@@ -29,8 +29,9 @@ Public Module Moodule1SampleSize
         Dim ProductFound As Boolean
         DeterminantValue = 1.0#
         For k = 0 To Norder - 1
-            ' A zero pivot starts a column search along row k; the routine returns 0 when the
-            ' entry checked in the last column is zero.
+            ' A zero pivot starts a column search along row k; the first non-zero entry's column is
+            ' exchanged with column k, and the routine returns 0 when every entry through the last
+            ' column is zero.
             If Matrix(k, k) = 0.0 Then
                 l = k
                 Do
@@ -54,6 +55,7 @@ Public Module Moodule1SampleSize
                             Matrix(j, k) = e
                         Next j
                         DeterminantValue = -DeterminantValue
+                        ProductFound = True
                     End If
                 Loop Until ProductFound
             End If
