@@ -49,7 +49,6 @@ Public Class Form1
         ' Draw the Bitmap on the page. 
         Dim destRect As New Rectangle(0, 0, formSize.Width, formSize.Height)
         e.Graphics.DrawImage(bm, destRect)
-        e.Graphics.Dispose()
         Me.Invalidate()
         Me.Refresh()
         Me.Show()

@@ -44,7 +44,6 @@ Public Class Form11
         ' printable area.
         Dim areaToPrint As New Rectangle(0, 0, Size.Width, Size.Height)
         e.Graphics.DrawImage(MyBitMap, areaToPrint)
-        e.Graphics.Dispose()
 
         Me.Invalidate()
         Me.Refresh()

@@ -38,7 +38,6 @@ Public Class Form9
         Me.DrawToBitmap(objBitmap, New Rectangle(0, 0, sz.Width, sz.Height))
         rect = New System.Drawing.Rectangle(0, 0, sz.Width, sz.Height)
         e.Graphics.DrawImage(objBitmap, rect)
-        e.Graphics.Dispose()
         Me.Invalidate()
         Me.Refresh()
         Me.Show()
