@@ -79,13 +79,21 @@ Public Module Moodule1SampleSize
     End Function
 
     ''' <summary>
+    ''' The symmetric 4 by 4 correlation matrix of groups 1 to 4, with ones on the diagonal.
+    ''' </summary>
+    Public Function CorrelationMatrix(ByVal rho12 As Double, ByVal rho13 As Double, ByVal rho14 As Double, ByVal rho23 As Double, _
+                                      ByVal rho24 As Double, ByVal rho34 As Double) As Double(,)
+        Return {{1, rho12, rho13, rho14}, {rho12, 1, rho23, rho24}, {rho13, rho23, 1, rho34}, {rho14, rho24, rho34, 1}}
+    End Function
+
+    ''' <summary>
     ''' Builds the symmetric 4 by 4 correlation matrix with ones on the diagonal and flags DataError
     ''' when its determinant is zero or negative; det is returned either way. Example: all six rhos
     ''' at -0.5 give 1.5^3 times -0.5 = -1.6875, which is rejected; all at 0 give 1.
     ''' </summary>
     Public Sub ValidateCorrelationMatrix(ByVal rho12 As Double, ByVal rho13 As Double, ByVal rho14 As Double, ByVal rho23 As Double, _
                                                                      ByVal rho24 As Double, ByVal rho34 As Double, ByRef DataError As Byte, ByRef det As Double)
-        Dim CorrelMatrix(,) As Double = {{1, rho12, rho13, rho14}, {rho12, 1, rho23, rho24}, {rho13, rho23, 1, rho34}, {rho14, rho24, rho34, 1}}
+        Dim CorrelMatrix(,) As Double = CorrelationMatrix(rho12, rho13, rho14, rho23, rho24, rho34)
         Dim Norder As Integer = 4
 
         ' CorrelMatrix is local, so the elimination inside Determinant overwrites nothing the
@@ -97,6 +105,20 @@ Public Module Moodule1SampleSize
             DataError = 1
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Flags each text that is not a number (an empty text included), each with its own message box.
+    ''' </summary>
+    Public Sub ValidateNumeric(ByVal VarName() As String, ByVal VarText() As String, ByRef DataError As Byte)
+        Dim ii As Integer
+        For ii = 0 To UBound(VarText)
+            If Not IsNumeric(VarText(ii)) Then
+                MsgBox("Invalid data; value must be a number; variable name = " & VarName(ii) & _
+                       "; processing of the form will be terminated.  Enter valid value.")
+                DataError = 1
+            End If
+        Next
     End Sub
 
     ''' <summary>
@@ -268,6 +290,38 @@ Public Module Moodule1SampleSize
             cinvv = Sqrt(2.0) * halfcv * p
         End If
         Return cinvv
+    End Function
+
+    ''' <summary>
+    ''' Design effect of a two-stage sample with m elements in each PSU and intra-PSU correlation icc.
+    ''' </summary>
+    Public Function DesignEffect(ByVal m As Double, ByVal icc As Double) As Double
+        Return 1 + (m - 1) * icc
+    End Function
+
+    ''' <summary>
+    ''' Unit variance V1 of the contrast a = (1), (1, -1) or (1, -1, -1, 1) of one, two or four group
+    ''' means: the sum over i, j of a(i) a(j) rho(i, j) sigma(i) sigma(j). For one group it is
+    ''' sigma^2; for two, sigma1^2 + sigma2^2 - 2 rho12 sigma1 sigma2.
+    ''' </summary>
+    Public Function UnitVariance(ByVal sigma() As Double, ByVal CorrelMatrix(,) As Double) As Double
+        Dim a() As Double = {1, -1, -1, 1}
+        Dim V1 As Double = 0
+        Dim i, j As Integer
+        For i = 0 To UBound(sigma)
+            For j = 0 To UBound(sigma)
+                V1 = V1 + a(i) * a(j) * CorrelMatrix(i, j) * sigma(i) * sigma(j)
+            Next j
+        Next i
+        Return V1
+    End Function
+
+    ''' <summary>
+    ''' Power of the two-sided test with critical value za to detect the effect delta, given the
+    ''' standard error SE; delta 0 gives the level of the test.
+    ''' </summary>
+    Public Function PowerOfTest(ByVal delta As Double, ByVal SE As Double, ByVal za As Double) As Double
+        Return Cumnor(delta / SE - za) + Cumnor(-delta / SE - za)
     End Function
 
     ''' <summary>
