@@ -185,6 +185,7 @@ Partial Class Form1
         '
         'PrintDialog1
         '
+        Me.PrintDialog1.Document = Me.PrintDocument1
         Me.PrintDialog1.UseEXDialog = True
         '
         'RichTextBox1

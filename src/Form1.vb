@@ -28,7 +28,7 @@ Public Class Form1
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        ' Prints to the default printer without asking. Button6 shows the print dialog first.
+        ' Prints without asking, to the printer last chosen in Button6's dialog, else the default.
         PrintDocument1.Print()
     End Sub
 
@@ -43,12 +43,15 @@ Public Class Form1
 
         ' Create a Bitmap and draw the form into it. 
         Dim formSize As Size = Me.Size
-        Dim bm As New Bitmap(formSize.Width, formSize.Height, Me.CreateGraphics)
+        Dim formGraphics As Graphics = Me.CreateGraphics
+        Dim bm As New Bitmap(formSize.Width, formSize.Height, formGraphics)
         Me.DrawToBitmap(bm, New Rectangle(0, 0, formSize.Width, formSize.Height))
 
         ' Draw the Bitmap on the page. 
         Dim destRect As New Rectangle(0, 0, formSize.Width, formSize.Height)
         e.Graphics.DrawImage(bm, destRect)
+        bm.Dispose()
+        formGraphics.Dispose()
         Me.Invalidate()
         Me.Refresh()
         Me.Show()
@@ -77,9 +80,12 @@ Public Class Form1
     ''' </summary>
     Private Sub SaveFileDialog1_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles SaveFileDialog1.FileOk
         Dim formSize As Size = Me.Size
-        Dim bm As New Bitmap(formSize.Width, formSize.Height, Me.CreateGraphics)
+        Dim formGraphics As Graphics = Me.CreateGraphics
+        Dim bm As New Bitmap(formSize.Width, formSize.Height, formGraphics)
         Me.DrawToBitmap(bm, New Rectangle(0, 0, formSize.Width, formSize.Height))
-        bm.Save(SaveFileDialog1.FileName)
+        bm.Save(SaveFileDialog1.FileName, ImageFormatOf(SaveFileDialog1.FileName))
+        bm.Dispose()
+        formGraphics.Dispose()
     End Sub
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click

@@ -32,8 +32,9 @@ Public Class Form11
         ' Me.Size is the outer size, so the capture includes the title bar and border.
         Dim Size As Size = Me.Size
 
+        Dim MyGraphics As Graphics = Me.CreateGraphics
         MyBitMap = New Bitmap(Size.Width, Size.Height, _
-              Me.CreateGraphics)
+              MyGraphics)
 
         Me.DrawToBitmap(MyBitMap, _
                   New Rectangle(0, 0, _
@@ -44,6 +45,8 @@ Public Class Form11
         ' printable area.
         Dim areaToPrint As New Rectangle(0, 0, Size.Width, Size.Height)
         e.Graphics.DrawImage(MyBitMap, areaToPrint)
+        MyBitMap.Dispose()
+        MyGraphics.Dispose()
 
         Me.Invalidate()
         Me.Refresh()
@@ -78,14 +81,17 @@ Public Class Form11
         Dim MyBitMap As Bitmap
         Dim Size As Size = Me.Size
 
+        Dim MyGraphics As Graphics = Me.CreateGraphics
         MyBitMap = New Bitmap(Size.Width, Size.Height, _
-              Me.CreateGraphics)
+              MyGraphics)
 
         Me.DrawToBitmap(MyBitMap, _
                   New Rectangle(0, 0, _
                       Size.Width, _
                       Size.Height))
-        MyBitMap.Save(SaveFileDialog1.FileName)
+        MyBitMap.Save(SaveFileDialog1.FileName, ImageFormatOf(SaveFileDialog1.FileName))
+        MyBitMap.Dispose()
+        MyGraphics.Dispose()
     End Sub
 
     ''' <summary>

@@ -29,9 +29,12 @@ Public Class Form2
         Dim sz As Drawing.Size = Me.Size
         ' The form is captured at its on-screen size, frame included, and drawn unscaled from the
         ' page's top-left corner.
-        objBitmap = New Bitmap(sz.Width, sz.Height, Me.CreateGraphics)
+        Dim objGraphics As Graphics = Me.CreateGraphics
+        objBitmap = New Bitmap(sz.Width, sz.Height, objGraphics)
         Me.DrawToBitmap(objBitmap, New Rectangle(0, 0, sz.Width, sz.Height))
         e.Graphics.DrawImage(objBitmap, New Rectangle(0, 0, sz.Width, sz.Height))
+        objBitmap.Dispose()
+        objGraphics.Dispose()
         Me.Invalidate()
         Me.Refresh()
         Me.Show()
@@ -61,8 +64,11 @@ Public Class Form2
     ''' </summary>
     Private Sub SaveFileDialog1_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles SaveFileDialog1.FileOk
         Dim sz As Drawing.Size = Me.Size
-        Dim objBitmap As New Bitmap(sz.Width, sz.Height, Me.CreateGraphics)
+        Dim objGraphics As Graphics = Me.CreateGraphics
+        Dim objBitmap As New Bitmap(sz.Width, sz.Height, objGraphics)
         Me.DrawToBitmap(objBitmap, New Rectangle(0, 0, sz.Width, sz.Height))
-        objBitmap.Save(SaveFileDialog1.FileName)
+        objBitmap.Save(SaveFileDialog1.FileName, ImageFormatOf(SaveFileDialog1.FileName))
+        objBitmap.Dispose()
+        objGraphics.Dispose()
     End Sub
 End Class

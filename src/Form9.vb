@@ -38,6 +38,8 @@ Public Class Form9
         Me.DrawToBitmap(objBitmap, New Rectangle(0, 0, sz.Width, sz.Height))
         rect = New System.Drawing.Rectangle(0, 0, sz.Width, sz.Height)
         e.Graphics.DrawImage(objBitmap, rect)
+        objBitmap.Dispose()
+        objGraphics.Dispose()
         Me.Invalidate()
         Me.Refresh()
         Me.Show()
@@ -72,6 +74,8 @@ Public Class Form9
         objGraphics = Me.CreateGraphics
         objBitmap = New Bitmap(sz.Width, sz.Height, objGraphics)
         Me.DrawToBitmap(objBitmap, New Rectangle(0, 0, sz.Width, sz.Height))
-        objBitmap.Save(SaveFileDialog1.FileName)
+        objBitmap.Save(SaveFileDialog1.FileName, ImageFormatOf(SaveFileDialog1.FileName))
+        objBitmap.Dispose()
+        objGraphics.Dispose()
     End Sub
 End Class

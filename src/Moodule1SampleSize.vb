@@ -325,6 +325,22 @@ Public Module Moodule1SampleSize
     End Function
 
     ''' <summary>
+    ''' The image format that a saved form's file extension names: .bmp, .jpg or .gif, else PNG.
+    ''' </summary>
+    Public Function ImageFormatOf(ByVal FileName As String) As Imaging.ImageFormat
+        Select Case LCase(IO.Path.GetExtension(FileName))
+            Case ".bmp"
+                Return Imaging.ImageFormat.Bmp
+            Case ".jpg"
+                Return Imaging.ImageFormat.Jpeg
+            Case ".gif"
+                Return Imaging.ImageFormat.Gif
+            Case Else
+                Return Imaging.ImageFormat.Png
+        End Select
+    End Function
+
+    ''' <summary>
     ''' Inverse via a truncated series in odd powers of p for the inverse error function; 0.5 times
     ''' RootPi is the square root of Pi over 2. Several message boxes open during each call, so it
     ''' waits on the user at every step.

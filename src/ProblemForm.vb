@@ -177,11 +177,14 @@ Public Class ProblemForm
     Private Sub PrintDocument1_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         ' Me.Size is the outer size, so the capture includes the title bar and border.
         Dim Size As Size = Me.Size
-        Dim MyBitMap As New Bitmap(Size.Width, Size.Height, Me.CreateGraphics)
+        Dim MyGraphics As Graphics = Me.CreateGraphics
+        Dim MyBitMap As New Bitmap(Size.Width, Size.Height, MyGraphics)
         Me.DrawToBitmap(MyBitMap, New Rectangle(0, 0, Size.Width, Size.Height))
         ' The image is drawn at screen pixel size from the page origin, not scaled to the
         ' printable area.
         e.Graphics.DrawImage(MyBitMap, New Rectangle(0, 0, Size.Width, Size.Height))
+        MyBitMap.Dispose()
+        MyGraphics.Dispose()
         Me.Invalidate()
         Me.Refresh()
         Me.Show()
@@ -211,8 +214,11 @@ Public Class ProblemForm
     ''' </summary>
     Private Sub SaveFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles SaveFileDialog1.FileOk
         Dim Size As Size = Me.Size
-        Dim MyBitMap As New Bitmap(Size.Width, Size.Height, Me.CreateGraphics)
+        Dim MyGraphics As Graphics = Me.CreateGraphics
+        Dim MyBitMap As New Bitmap(Size.Width, Size.Height, MyGraphics)
         Me.DrawToBitmap(MyBitMap, New Rectangle(0, 0, Size.Width, Size.Height))
-        MyBitMap.Save(SaveFileDialog1.FileName)
+        MyBitMap.Save(SaveFileDialog1.FileName, ImageFormatOf(SaveFileDialog1.FileName))
+        MyBitMap.Dispose()
+        MyGraphics.Dispose()
     End Sub
 End Class

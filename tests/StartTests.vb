@@ -38,7 +38,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub SaveFormWritesThePictureToTheChosenFile()
-        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".png")
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".bmp")
         WithModal(Sub() main.Button5.PerformClick(),
                   Sub(dialog)
                       Dim controls As List(Of Control) = AllControls(dialog)
@@ -47,6 +47,7 @@ Public Class StartTests
                   End Sub)
         Using picture As Image = Image.FromFile(path)
             Assert.Equal(main.Size, picture.Size)
+            Assert.Equal(Imaging.ImageFormat.Bmp, picture.RawFormat)
         End Using
         IO.File.Delete(path)
     End Sub
@@ -62,6 +63,20 @@ Public Class StartTests
             Assert.NotEqual(Color.White.ToArgb(), page.GetPixel(main.Width \ 2, main.Height \ 2).ToArgb())
             Assert.Equal(Color.White.ToArgb(), page.GetPixel(10, main.Height + 20).ToArgb())
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrintScreenWithDialogPrintsWithTheChosenSettings()
+        Dim preview As New Printing.PreviewPrintController
+        main.PrintDocument1.PrintController = preview
+        WithModal(Sub() main.Button6.PerformClick(),
+                  Sub(dialog)
+                      Dim controls As List(Of Control) = AllControls(dialog)
+                      controls.OfType(Of NumericUpDown)().Single().Value = 2
+                      controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
+                  End Sub)
+        Assert.Equal(2S, main.PrintDocument1.PrinterSettings.Copies)
+        Assert.Single(preview.GetPreviewPageInfo())
     End Sub
 
     Private Function AllControls(ByVal parent As Control) As List(Of Control)
