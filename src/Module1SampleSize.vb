@@ -6,7 +6,7 @@ Imports System.Math
 ''' Validators here only ever set DataError to 1 and never back to 0, so callers must clear it
 ''' before checking a form.
 ''' </summary>
-Public Module Moodule1SampleSize
+Public Module Module1SampleSize
 
     Public Pi As Double = 3.141592653589793
     ''' <summary>
