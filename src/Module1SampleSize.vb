@@ -26,7 +26,7 @@ Public Module Module1SampleSize
         ' Converted to Visual Basic 9/19/2018 .
         Dim DeterminantValue, e As Double
         Dim i, j, k, l As Integer
-        Dim ProductFound As Boolean
+        Dim PivotFound As Boolean
         DeterminantValue = 1.0#
         For k = 0 To Norder - 1
             ' A zero pivot starts a column search along row k; the first non-zero entry's column is
@@ -35,13 +35,13 @@ Public Module Module1SampleSize
             If Matrix(k, k) = 0.0 Then
                 l = k
                 Do
-                    ProductFound = True
+                    PivotFound = True
                     If Matrix(k, l) = 0.0 Then
                         If l = Norder - 1 Then
                             DeterminantValue = 0.0
                             Return DeterminantValue
                         Else
-                            ProductFound = False
+                            PivotFound = False
                             l = l + 1
                         End If
                     End If
@@ -55,9 +55,9 @@ Public Module Module1SampleSize
                             Matrix(j, k) = e
                         Next j
                         DeterminantValue = -DeterminantValue
-                        ProductFound = True
+                        PivotFound = True
                     End If
-                Loop Until ProductFound
+                Loop Until PivotFound
             End If
             ' The result is the product of the diagonal pivots, carrying the sign from any column
             ' exchanges.
@@ -165,7 +165,7 @@ Public Module Module1SampleSize
         ' of accuracy if x is near endpoints of 0 and 1..
         ' The function value is the upper tail area under
         ' the normal curve.
-        ' LetCumNor = gtLet(Z>x)
+        ' CumNor = Prob(Z>x)
         ' begin function CumNor
         ' The following function evaluates the integral of the
         ' standard normal distribution function ("cumnor") using the
@@ -174,7 +174,7 @@ Public Module Module1SampleSize
         ' quadrature)
         ' To translate from the notation used in the text to
         ' here, replace "x" by "z" and "x/sqrt(2)" by "x".
-        ' By symmetry, gtLet (Z <  - x) = gtLet(Z > x) so this function
+        ' By symmetry, Prob(Z < -x) = Prob(Z > x) so this function
         ' will handle that case as well.
         ' This approximation is valid for
         ' x values between -5.9978 and 5,9978, only and gives
@@ -406,13 +406,13 @@ Public Module Module1SampleSize
         ' See program SampleSizeNormalCL.MapleProgram.pdf.
         ' Simplified to one table based on pvalue.
 
-        Dim i, comparison As Integer
-        comparison = 37
+        Dim i, TableBound As Integer
+        TableBound = 37
         ' Arrays run 0 to 37 but only 0 to 36 are filled; element 37 stays 0 and is never read,
         ' since the loop stops at i = 35 and reads up to i + 1 = 36. Both columns must stay
         ' ascending for the interval search to work.
-        Dim ZscoreLookup(comparison) As Double
-        Dim PvalueLookup(comparison) As Double
+        Dim ZscoreLookup(TableBound) As Double
+        Dim PvalueLookup(TableBound) As Double
         ZscoreLookup(0) = -5.9978
         PvalueLookup(0) = 0.000000001
         ZscoreLookup(1) = -5.612
@@ -501,7 +501,7 @@ Public Module Module1SampleSize
                     zvalue = 6.0
                 End If
                 If pvalue >= 0.000000001 And pvalue <= 0.999999999 Then
-                    For i = 0 To comparison - 2
+                    For i = 0 To TableBound - 2
                         ' A value equal to a table point matches the lower interval first; both
                         ' neighbouring intervals give the same z there.
                         If pvalue >= PvalueLookup(i) And pvalue <= PvalueLookup(i + 1) Then
@@ -539,10 +539,10 @@ Public Module Module1SampleSize
         ' See program SampleSizeNormalCL.MapleProgram.pdf.
         ' Simplified to one table based on pvalue.
 
-        Dim i, comparison As Integer
-        comparison = 37
-        Dim ZscoreLookup(comparison) As Double
-        Dim PvalueLookup(comparison) As Double
+        Dim i, TableBound As Integer
+        TableBound = 37
+        Dim ZscoreLookup(TableBound) As Double
+        Dim PvalueLookup(TableBound) As Double
         ZscoreLookup(0) = -5.9978
         PvalueLookup(0) = 0.000000001
         ZscoreLookup(1) = -5.612
@@ -625,7 +625,7 @@ Public Module Module1SampleSize
             pvalue = 1.0
         End If
         If zvalue >= -5.9978 And zvalue <= 5.9978 Then
-            For i = 0 To comparison - 2
+            For i = 0 To TableBound - 2
                 If zvalue >= ZscoreLookup(i) And zvalue <= ZscoreLookup(i + 1) Then
                     pvalue = PvalueLookup(i) + (PvalueLookup(i + 1) - PvalueLookup(i)) * (zvalue - ZscoreLookup(i)) / (ZscoreLookup(i + 1) - ZscoreLookup(i))
                     Exit Sub
