@@ -38,8 +38,8 @@ Public Class Form1
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         ' Declare variables and get print area. 
-        Dim pageHeight As Integer = PrintDocument1.DefaultPageSettings.PrintableArea.Width
-        Dim pageWidth As Integer = PrintDocument1.DefaultPageSettings.PrintableArea.Height
+        Dim pageWidth As Integer = PrintDocument1.DefaultPageSettings.PrintableArea.Width
+        Dim pageHeight As Integer = PrintDocument1.DefaultPageSettings.PrintableArea.Height
 
         ' Create a Bitmap and draw the form into it. 
         Dim formSize As Size = Me.Size

@@ -18,15 +18,13 @@ Public Class Form11
     ''' Each printed page is a fresh snapshot of the whole form as it looks at print time.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
-        Dim FormWidth As Integer
-        FormWidth = 0
+        Dim pageWidth As Integer
 
-        FormWidth = PrintDocument1.DefaultPageSettings.PrintableArea.Width
+        pageWidth = PrintDocument1.DefaultPageSettings.PrintableArea.Width
 
-        Dim FormHeight As Integer
-        FormHeight = 0
+        Dim pageHeight As Integer
 
-        FormHeight = PrintDocument1.DefaultPageSettings.PrintableArea.Height
+        pageHeight = PrintDocument1.DefaultPageSettings.PrintableArea.Height
 
         Dim MyBitMap As Bitmap
         ' Me.Size is the outer size, so the capture includes the title bar and border.

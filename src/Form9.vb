@@ -24,12 +24,10 @@ Public Class Form9
         Dim objBitmap As Bitmap
         Dim objGraphics As Graphics
         Dim rect As System.Drawing.Rectangle
-        Dim stringBmpHeight As Integer = 0
-        Dim stringBmpWidth As Integer = 0
-        stringBmpWidth = 0
-        stringBmpWidth = PrintDocument1.DefaultPageSettings.PrintableArea.Width
-        stringBmpHeight = 0
-        stringBmpHeight = PrintDocument1.DefaultPageSettings.PrintableArea.Height
+        Dim pageHeight As Integer
+        Dim pageWidth As Integer
+        pageWidth = PrintDocument1.DefaultPageSettings.PrintableArea.Width
+        pageHeight = PrintDocument1.DefaultPageSettings.PrintableArea.Height
         Dim sz As Drawing.Size = Me.Size
         objGraphics = Me.CreateGraphics
         ' The form is captured at its on-screen size, frame included, and drawn unscaled from the
